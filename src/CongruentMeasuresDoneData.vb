@@ -6,11 +6,11 @@ Public Class CongruentMeasuresDoneData
     Public cAngleMesId As Integer
     Public angMes As Integer
 
-    Public Sub New(ByVal aId As String, ByVal cAngleMes As String, ByVal angMesId As String)
+    Public Sub New(ByVal aId As String, ByVal cAngleMesId As String, ByVal angMes As String)
         angId = aId
         ' CInt throws on empty or non-numeric text; fractions round to even.
-        cAngleMesId = CInt(cAngleMes)
-        angMes = CInt(angMesId)
+        Me.cAngleMesId = CInt(cAngleMesId)
+        Me.angMes = CInt(angMes)
     End Sub
 
 End Class
